@@ -953,4 +953,36 @@ Public Class fPreview
         End If
 
     End Sub
+
+    'Marks in red the numbers of the repeated questions in the question previews.
+    Sub colorText()
+        For Each box As RichTextBox In New RichTextBox() {questionPreview, userViewQuestions, fLargePreview.largePreviewQuestions}
+            For Each number As String In questRepeat
+                If box.Find(number) >= 0 Then box.SelectionColor = Color.Red
+            Next
+            box.Select(0, 0)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Saves the current form (1) or every form (2) as Rich Text, the worksheet followed by its
+    ''' answer key. Save All numbers its files by form.
+    ''' </summary>
+    Sub save(ByVal files As Integer)
+        Dim saveFile As New SaveFileDialog
+        saveFile.Filter = "Rich Text Format (*.rtf)|*.rtf"
+        If saveFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            For form As Integer = IIf(files = 1, pageNum.Value, 1) To IIf(files = 1, pageNum.Value, pageNum.Maximum)
+                questionPreview.Clear()
+                answerPreview.Clear()
+                createWorksheet(form - 1)
+                questionPreview.AppendText(answerPreview.Text)
+                questionPreview.SaveFile(IIf(files = 1, saveFile.FileName, IO.Path.ChangeExtension(saveFile.FileName, Nothing) & form & IO.Path.GetExtension(saveFile.FileName)))
+            Next
+        End If
+        ' The previews show the current form again.
+        questionPreview.Clear()
+        answerPreview.Clear()
+        createWorksheet(Convert.ToInt32(pageNum.Value - 1))
+    End Sub
 End Class

@@ -220,6 +220,9 @@ Module pmCreateForm
                             .questionPreview.SelectionFont = New Font(.questionPreview.Font.FontFamily, 721 - textBlockSize)
                         End If
                     End If
+                    ' Text appended after a sized line keeps the box's own font.
+                    .questionPreview.Select(.questionPreview.TextLength, 0)
+                    .questionPreview.SelectionFont = .questionPreview.Font
                     If .separator.Checked = True And i < iterator + difference - 1 Then
                         .questionPreview.AppendText("_______________________________________________________________________" & vbLf)
                     End If

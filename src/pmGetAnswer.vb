@@ -244,4 +244,19 @@ Module pmGetAnswer
         End With
     End Function
 
+    ''' <summary>
+    ''' The fraction numerator/denominator in lowest terms as "n/d", with the sign on the
+    ''' numerator: reduce(6, -4) is "-3/2".
+    ''' </summary>
+    Function reduce(ByVal numerator As Integer, ByVal denominator As Integer) As String
+        Dim divisor As Integer = Math.Abs(numerator)
+        Dim remainder As Integer = Math.Abs(denominator)
+        While remainder <> 0
+            Dim nextRemainder As Integer = divisor Mod remainder
+            divisor = remainder
+            remainder = nextRemainder
+        End While
+        reduce = (Math.Sign(denominator) * numerator \ divisor) & "/" & (Math.Abs(denominator) \ divisor)
+    End Function
+
 End Module

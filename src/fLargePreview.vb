@@ -1,0 +1,6 @@
+''' <summary>
+''' The worksheet and its key at full size, filled by fPreview.
+''' </summary>
+Public Class fLargePreview
+
+End Class
