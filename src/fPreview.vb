@@ -958,7 +958,8 @@ Public Class fPreview
     Sub colorText()
         For Each box As RichTextBox In New RichTextBox() {questionPreview, userViewQuestions, fLargePreview.largePreviewQuestions}
             For Each number As String In questRepeat
-                If box.Find(number) >= 0 Then box.SelectionColor = Color.Red
+                Dim at As Integer = box.Text.IndexOf(number)
+                If at >= 0 Then box.Select(at, number.Length) : box.SelectionColor = Color.Red
             Next
             box.Select(0, 0)
         Next

@@ -73,12 +73,14 @@ Public Class JobTests
         window.openEnded.Checked = True
         window.uniqueSolution.Checked = True
         window.fractions.Checked = True
-        window.wholeNumbers.Checked = False
+        window.wholeNumbersCount.Value = 2
+        window.fractionCount.Value = 4
         generate(window, 6, 0, 0)
         For question = 0 To 5
             Dim answer = pmMultiFormMod.wsAns(0)(question)
             Assert.Contains(answer, window.answerPreview.Text)
-            Assert.Contains("/", answer)
+            ' The first questions get the integer answers, the others fractions.
+            Assert.Equal(question >= 2, answer.Contains("/"))
             For Each fraction In Text.RegularExpressions.Regex.Matches(answer, "(-?\d+)/(\d+)").Cast(Of Text.RegularExpressions.Match)()
                 Dim numerator = Math.Abs(CInt(fraction.Groups(1).Value)), denominator = CInt(fraction.Groups(2).Value)
                 Assert.True(denominator > 1 And Enumerable.Range(2, denominator - 1).All(Function(d) numerator Mod d <> 0 Or denominator Mod d <> 0), answer)
