@@ -2,7 +2,7 @@ Namespace My
 
     ''' <summary>
     ''' The start: the default instance of fPreview is the main form, so the modules' fPreview.xxx
-    ''' reach the window on screen. My.Settings is saved on exit.
+    ''' reach the window on screen. fPreview_close saves My.Settings.
     ''' </summary>
     Partial Friend Class MyApplication
 
@@ -11,7 +11,6 @@ Namespace My
             MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
             Me.IsSingleInstance = False
             Me.EnableVisualStyles = True
-            Me.SaveMySettingsOnExit = True
             Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
         End Sub
 
