@@ -228,70 +228,24 @@ Public Class fPreview
         fLargePreview.largePreviewAnswers.Clear()
         fLargePreview.largePreviewQuestions.Clear()
 
-        ' Hidden while every character is reselected and resized, so the intermediate selections
-        ' are not drawn.
-        userViewQuestions.Visible = False
-        userViewAnswers.Visible = False
+        ' Mono gives the whole text the box's own font when the box first gets its window, so the
+        ' windows are made before the text goes in.
+        Dim windows() As IntPtr = {userViewQuestions.Handle, userViewAnswers.Handle}
 
         ' The large preview keeps the full-size RTF; only the user view boxes are shrunk.
         fLargePreview.largePreviewQuestions.Rtf = questionPreview.Rtf
         fLargePreview.largePreviewAnswers.Rtf = answerPreview.Rtf
-        For i As Integer = 0 To 1
-            If i = 0 Then
-                userViewQuestions.Rtf = questionPreview.Rtf
-                userViewQuestions.SelectAll()
-            Else
-                userViewAnswers.Rtf = answerPreview.Rtf
-                userViewAnswers.SelectAll()
-            End If
-            Dim charPos As Integer = IIf(i = 0, userViewQuestions.SelectionStart, userViewAnswers.SelectionStart)
-            Dim len As Integer = IIf(i = 0, userViewQuestions.SelectionLength, userViewAnswers.SelectionLength)
 
-            ' One character at a time, because a wider selection with mixed sizes would lose the
-            ' per-character size ratio.
-            For x As Integer = 0 To len - 1
-                If i = 0 Then
-                    userViewQuestions.SelectionStart = charPos + x
-                    userViewQuestions.SelectionLength = 1
-                Else
-                    userViewAnswers.SelectionStart = charPos + x
-                    userViewAnswers.SelectionLength = 1
-                End If
-
-                ' SelectionFont can be Nothing, so the check guards the resize.
-                Dim sizeFont As Font = IIf(i = 0, userViewQuestions.SelectionFont, userViewAnswers.SelectionFont)
-
-                If Not sizeFont Is Nothing Then
-
-                    If sizeFont.Size = 12 Then
-
-                        If i = 0 Then
-                            userViewQuestions.SelectionFont = New Font(sizeFont.Name, (7.5), sizeFont.Style)
-                        Else
-                            userViewAnswers.SelectionFont = New Font(sizeFont.Name, (7.5), sizeFont.Style)
-
-                        End If
-
-                    Else
-
-                        ' Sizes other than 12 scale by 7/12 for questions and 7.5/12 for answers.
-                        ' For example, 14 pt becomes about 8.17 pt in questions and 8.75 pt in
-                        ' answers. Size 12 maps to 7.5 in both boxes.
-                        Dim newSize As Decimal = (sizeFont.Size * IIf(i = 0, 7, 7.5)) / 12
-                        If i = 0 Then
-                            userViewQuestions.SelectionFont = New Font(sizeFont.Name, Convert.ToSingle(newSize), sizeFont.Style)
-                        Else
-                            userViewAnswers.SelectionFont = New Font(sizeFont.Name, Convert.ToSingle(newSize), sizeFont.Style)
-                        End If
-                    End If
-                End If
-            Next
-        Next
+        ' Every font size in the RTF (\fs, in half points) is scaled. Size 12 maps to 7.5 in both
+        ' boxes; other sizes scale by 7/12 for questions and 7.5/12 for answers. For example, 14 pt
+        ' becomes about 8.17 pt in questions and 8.75 pt in answers.
+        userViewQuestions.Rtf = System.Text.RegularExpressions.Regex.Replace(questionPreview.Rtf, "\\fs(\d+)", Function(size) "\fs" & IIf(size.Groups(1).Value = "24", 15, Math.Round(size.Groups(1).Value * 7 / 12)))
+        userViewAnswers.Rtf = System.Text.RegularExpressions.Regex.Replace(answerPreview.Rtf, "\\fs(\d+)", Function(size) "\fs" & IIf(size.Groups(1).Value = "24", 15, Math.Round(size.Groups(1).Value * 7.5 / 12)))
 
         userViewQuestions.Visible = True
         userViewAnswers.Visible = True
 
-        ' Puts the caret at the start after the per-character selections.
+        ' Puts the caret at the start.
         userViewQuestions.Select(0, 0)
     End Sub
 

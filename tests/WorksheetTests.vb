@@ -25,22 +25,23 @@ Public Class WorksheetTests
     End Sub
 
     <Fact>
-    Public Sub EveryRow_keepsTheTwelvePointTypeOnEachGenerate()
+    Public Sub EveryRow_keepsTheTwelvePointTypeOnEachGenerate_andTheSmallPreviewShrinksIt()
         Dim window = openWindow()
         For Each time In {1, 2}
             generate(window, 25, 1, 0)
             If time = 1 Then window.preview.PerformClick()
             window.largePreview.PerformClick()
-            ' Mono's RichTextBox shows the small preview shrunk the first time only.
-            For Each box In If(time = 1, {largePreview().largePreviewQuestions, window.userViewQuestions}, {largePreview().largePreviewQuestions})
-                Dim start = 0
-                For Each line In box.Text.Split(vbLf)
-                    If line.Trim() <> "" Then
-                        box.Select(start + line.Length - line.TrimStart().Length, 1)
-                        If box Is window.userViewQuestions Then Assert.InRange(box.SelectionFont.Size, 6.0F, 7.5F) Else Assert.Equal(12.0F, box.SelectionFont.Size)
-                    End If
-                    start += line.Length + 1
-                Next
+            Dim large = largePreview().largePreviewQuestions, small = window.userViewQuestions
+            Dim start = 0
+            For Each line In large.Text.Split(vbLf)
+                If start >= large.TextLength Then Exit For
+                large.Select(start + line.Length - line.TrimStart().Length, 1)
+                small.Select(large.SelectionStart, 1)
+                If line.Trim() <> "" Then Assert.Equal(12.0F, large.SelectionFont.Size)
+                ' 12 points become 7.5 and other sizes 7/12 of theirs; Mono's RTF reader keeps whole points.
+                Dim shrunk As Single = IIf(large.SelectionFont.Size = 12, 7.5F, large.SelectionFont.Size * 7 / 12)
+                Assert.InRange(small.SelectionFont.Size, shrunk - 1, shrunk)
+                start += line.Length + 1
             Next
         Next
     End Sub
