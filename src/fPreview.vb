@@ -201,6 +201,9 @@ Public Class fPreview
         'Creates the worksheets with the parameters given.
         questionType()
 
+        'Creates the viewing panels with the correct formatting of the questions.
+        createView()
+
         'shows the warning message for any repeated questions
         If questRepeat.Count > 0 Then
             colorText()
@@ -216,9 +219,6 @@ Public Class fPreview
         ProgressBar1.Value = 0
         ProgressBar1.Hide()
         generateForms.Enabled = True
-
-        'Creates the viewing panels with the correct formatting of the questions.
-        createView()
     End Sub
 
     'Creates the user view and larger preview panels for the worksheets.
@@ -241,6 +241,12 @@ Public Class fPreview
         ' becomes about 8.17 pt in questions and 8.75 pt in answers.
         userViewQuestions.Rtf = System.Text.RegularExpressions.Regex.Replace(questionPreview.Rtf, "\\fs(\d+)", Function(size) "\fs" & IIf(size.Groups(1).Value = "24", 15, Math.Round(size.Groups(1).Value * 7 / 12)))
         userViewAnswers.Rtf = System.Text.RegularExpressions.Regex.Replace(answerPreview.Rtf, "\\fs(\d+)", Function(size) "\fs" & IIf(size.Groups(1).Value = "24", 15, Math.Round(size.Groups(1).Value * 7.5 / 12)))
+
+        ' Mono writes text in the box's own colour with no colour table, and such text takes the
+        ' colour of the box it is read into, white here; on Windows the RTF carries black. The
+        ' repeated questions are marked after this.
+        userViewQuestions.Select(0, userViewQuestions.TextLength)
+        userViewQuestions.SelectionColor = questionPreview.ForeColor
 
         userViewQuestions.Visible = True
         userViewAnswers.Visible = True
@@ -534,9 +540,10 @@ Public Class fPreview
         numForms.Enabled = True
 
 
-        ' Leaves preview mode if it is active, restoring the narrow 540 width.
+        ' Leaves preview mode if it is active, restoring the narrow 540 width, scaled as in
+        ' preview_Click.
         If preview.Text = "Back" Then
-            Width = 540
+            ClientSize = New Size((540 - 17) * CurrentAutoScaleDimensions.Width / 6, ClientSize.Height)
             panelPreview.Visible = False
             preview.Text = "Preview"
         End If
@@ -794,8 +801,13 @@ Public Class fPreview
 
     'Opens the webpage.
     Private Sub ToolStripLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel1.Click
-        ' Process.Start passes the address to the shell, which opens the default browser.
-        System.Diagnostics.Process.Start("http://www.ralnonix.example")
+        ' Process.Start passes the address to the shell, which opens the default browser. Mono 6
+        ' hands no address on and throws, so there xdg-open is given it.
+        Try
+            System.Diagnostics.Process.Start("http://www.ralnonix.example")
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", "http://www.ralnonix.example")
+        End Try
     End Sub
 
     'When the checkbox is pressed, the color will change.
@@ -868,7 +880,12 @@ Public Class fPreview
             pageNum.Visible = True
             Label6.Visible = True
             ' 767 widens the form to show the preview panel; 540 restores the settings-only width.
-            Width = 767
+            ' Both are window widths at the designed font, 17 of them the borders (the designed
+            ' client is 523). The client part is scaled as AutoScaleMode Font scaled the layout: by
+            ' the running font's width against the designed 6. Mono's font is wider (7 here), and
+            ' its AutoScaleFactor is back at 1 once the layout is scaled; on Windows at the designed
+            ' font the scale is 1.
+            ClientSize = New Size((767 - 17) * CurrentAutoScaleDimensions.Width / 6, ClientSize.Height)
 
             numForms.Enabled = False
 
@@ -895,7 +912,7 @@ Public Class fPreview
             largePreview.Visible = False
             pageNum.Visible = False
             Label6.Visible = False
-            Width = 540
+            ClientSize = New Size((540 - 17) * CurrentAutoScaleDimensions.Width / 6, ClientSize.Height)
 
             numForms.Enabled = True
 

@@ -174,17 +174,22 @@ Public Class JobTests
     <Fact>
     Public Sub Preview_widensTheWindowScrollsTheFormsAndGoesBack()
         Dim window = openWindow()
+        Dim startWidth = window.Width
         window.numForms.SelectedIndex = 1
         generate(window, 4, 0, 0)
         window.preview.PerformClick()
-        Assert.Equal(767, window.Width)
+        For Each control As Control In {window.pageNum, window.Label6, window.panelPreview}
+            Assert.InRange(control.Right, 1, window.ClientSize.Width)
+        Next
         Assert.True(window.userViewQuestions.Visible)
         Assert.Equal(words(window.questionPreview.Text), words(window.userViewQuestions.Text))
+        window.userViewQuestions.Select(window.userViewQuestions.Text.IndexOf(" 1. "), 3)
+        Assert.Equal(Drawing.Color.Black.ToArgb(), window.userViewQuestions.SelectionColor.ToArgb())
         window.pageNum.Value = 2
         Assert.Contains(pmMultiFormMod.wsEq1(1)(0), window.userViewQuestions.Text)
         Assert.Contains(pmMultiFormMod.wsEq1(1)(0), window.questionPreview.Text)
         window.preview.PerformClick()
-        Assert.Equal(540, window.Width)
+        Assert.Equal(startWidth, window.Width)
         Assert.False(window.panelPreview.Visible)
     End Sub
 
@@ -261,13 +266,15 @@ Public Class JobTests
 
     <Fact>
     Public Sub Clear_emptiesThePreviewsAndResetsTheButtons()
-        Dim window = generate(openWindow(), 3, 0, 0)
+        Dim window = openWindow()
+        Dim startWidth = window.Width
+        generate(window, 3, 0, 0)
         window.preview.PerformClick()
         window.clear.PerformClick()
         Assert.Equal("", window.questionPreview.Text & window.answerPreview.Text & window.userViewQuestions.Text)
         Assert.False(window.printFile.Enabled Or window.saveOneOnly.Enabled Or window.preview.Enabled)
         Assert.Equal("Preview", window.preview.Text)
-        Assert.Equal(540, window.Width)
+        Assert.Equal(startWidth, window.Width)
     End Sub
 
     <Fact>
@@ -277,6 +284,24 @@ Public Class JobTests
         Assert.False(window.ToolTip1.Active Or window.comment3.Visible)
         window.hints.Checked = False
         Assert.True(window.ToolTip1.Active And window.comment3.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Link_opensTheMakersPageInTheBrowser()
+        Dim opened = IO.Path.Combine(IO.Path.GetTempPath(), "opened.txt")
+        Dim browser = IO.Path.Combine(IO.Path.GetTempPath(), "browser.sh")
+        IO.File.Delete(opened)
+        IO.File.WriteAllText(browser, "#!/bin/sh" & vbLf & "echo ""$1"" > " & opened & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & browser).WaitForExit()
+        Environment.SetEnvironmentVariable("BROWSER", browser)
+        Dim window = openWindow()
+        window.ToolStripLabel1.PerformClick()
+        For wait = 1 To 40
+            If IO.File.Exists(opened) AndAlso IO.File.ReadAllText(opened) <> "" Then Exit For
+            Threading.Thread.Sleep(250)
+        Next
+        Assert.Equal("http://www.ralnonix.example", IO.File.ReadAllText(opened).Trim())
+        Assert.True(window.Visible)
     End Sub
 
 End Class

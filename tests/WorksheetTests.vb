@@ -16,7 +16,7 @@ Public Class WorksheetTests
         Dim repeated = Enumerable.Range(0, 25).Where(Function(i) Enumerable.Range(0, 25).Any(Function(j) i <> j And pmQuesType.eq1(i) = pmQuesType.eq1(j) And pmQuesType.eq2(i) = pmQuesType.eq2(j))).ToList()
         Assert.NotEmpty(repeated)
         Assert.Equal(String.Format("You have {0} repeated questions.", repeated.Count), window.warnings.Text)
-        For Each box In {window.questionPreview, largePreview().largePreviewQuestions}
+        For Each box In {window.questionPreview, window.userViewQuestions, largePreview().largePreviewQuestions}
             For question = 0 To 24
                 box.Select(box.Text.IndexOf(String.Format("{0,2}. ", question + 1)), 3)
                 Assert.Equal(repeated.Contains(question), box.SelectionColor.ToArgb() = Drawing.Color.Red.ToArgb())
