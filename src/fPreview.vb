@@ -293,7 +293,7 @@ Public Class fPreview
         fLargePreview.largePreviewQuestions.Clear()
 
         'number of forms changes preview
-        If totalQuestions > 1 Then
+        If totalQuestions > 0 Then
             ' pageNum is 1-based and worksheets are indexed from 0, so page 1 builds worksheet 0.
             createWorksheet(Convert.ToInt32(pageNum.Value - 1))
             createView()

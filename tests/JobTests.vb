@@ -194,6 +194,16 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub FormScroll_showsEachFormOfAOneQuestionWorksheet()
+        Dim window = openWindow()
+        window.numForms.SelectedIndex = 1
+        generate(window, 1, 0, 0)
+        window.pageNum.Value = 2
+        Assert.Contains(pmMultiFormMod.wsEq1(1)(0), window.questionPreview.Text)
+        Assert.Contains("1. " & pmMultiFormMod.wsLetter(1)(0), window.answerPreview.Text)
+    End Sub
+
+    <Fact>
     Public Sub LargePreview_showsTheWorksheetAndKeyAtFullSize()
         Dim window = generate(openWindow(), 3, 1, 0)
         window.preview.PerformClick()
