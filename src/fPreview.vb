@@ -334,12 +334,16 @@ Public Class fPreview
 
             ' Splits a new quesType1 value between the two counts. While whole numbers are below
             ' their maximum they take the change: quesType1 10 with 3 fractions makes whole 7.
-            ' Otherwise fractions take the remainder.
-            If wholeNumbersCount.Value < wholeNumbersCount.Maximum Then
+            ' Otherwise, or where whole numbers would fall below their minimum, fractions take the
+            ' remainder; where fractions would fall below theirs, whole numbers take it. Where
+            ' neither can, as at 1 with both at their minimum of 1, quesType1 goes back.
+            If (wholeNumbersCount.Value < wholeNumbersCount.Maximum Or quesType1.Value - wholeNumbersCount.Value < fractionCount.Minimum) And quesType1.Value - fractionCount.Value >= wholeNumbersCount.Minimum Then
                 wholeNumbersCount.Value = quesType1.Value - fractionCount.Value
-            Else
+            ElseIf quesType1.Value - wholeNumbersCount.Value >= fractionCount.Minimum Then
 
                 fractionCount.Value = quesType1.Value - wholeNumbersCount.Value
+            Else
+                quesType1.Value = wholeNumbersCount.Value + fractionCount.Value
             End If
         End If
     End Sub
@@ -778,9 +782,9 @@ Public Class fPreview
     'Scrolls the variables
     Private Sub firstVarNum_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles firstVarNum.Scroll
         ' The two letters must differ. When the texts match, the other index moves one step and
-        ' both texts are refreshed.
-        If firstVarNum.Value <= 24 And firstVarNum.Value >= 2 Then
-            firstVar.Text = getVariable(firstVarNum.Value)
+        ' both texts are refreshed. Scroll comes before Value changes, so NewValue is read.
+        If e.NewValue <= 24 And e.NewValue >= 2 Then
+            firstVar.Text = getVariable(e.NewValue)
             If firstVar.Text = secondVar.Text Then
                 secondVarNum.Value -= 1
             End If
@@ -790,8 +794,8 @@ Public Class fPreview
 
     Private Sub secondVarNum_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles secondVarNum.Scroll
         ' Mirror of firstVarNum_Scroll: a match moves the first index up by one.
-        If secondVarNum.Value <= 23 And secondVarNum.Value >= 1 Then
-            secondVar.Text = getVariable(secondVarNum.Value)
+        If e.NewValue <= 23 And e.NewValue >= 1 Then
+            secondVar.Text = getVariable(e.NewValue)
             If secondVar.Text = firstVar.Text Then
                 firstVarNum.Value += 1
             End If

@@ -23,7 +23,7 @@ Module pmCreateSystem
                     displayLine2 = displayLine1 & String.Format(" - {0} = ", var2) & constant
                 ElseIf coef2 > 1 Then
                     displayLine2 = displayLine1 & " + " & coef2 & String.Format("{0} = ", var2) & constant
-                ElseIf coef2 < -1 Then
+                Else
                     displayLine2 = displayLine1 & " - " & Math.Abs(coef2) & String.Format("{0} = ", var2) & constant
                 End If
                 displayLine = displayLine2

@@ -134,11 +134,13 @@ Module pmGetAnswer
                         fAnswer = IIf(.multChoice.Checked, String.Format("({0}, {1}) = ", var1(counter), var2(counter)), "") & "(" & xAnswer & ", " & yAnswer & ")"
                     ElseIf (otherType = 1 And (answerPos = 0 Or answerPos = 1) Or otherType = 0) Then
                         Do
-                            wrongNum1 = randum.Next(Convert.ToInt32(-.maxXanswer.Value), Convert.ToInt32(.maxXanswer.Value + 1))
-                            ' This needs maxYanswer of at least 2 or the loop never ends. It rules
+                            ' As for the answer, maxYanswer caps the numerators and maxXanswer the
+                            ' denominators.
+                            wrongNum1 = randum.Next(Convert.ToInt32(-.maxYanswer.Value), Convert.ToInt32(.maxYanswer.Value + 1))
+                            ' This needs maxXanswer of at least 2 or the loop never ends. It rules
                             ' out denominators 0, 1 and -1.
                             Do
-                                wrongDen1 = randum.Next(Convert.ToInt32(-.maxYanswer.Value), Convert.ToInt32(.maxYanswer.Value + 1))
+                                wrongDen1 = randum.Next(Convert.ToInt32(-.maxXanswer.Value), Convert.ToInt32(.maxXanswer.Value + 1))
                             Loop Until Math.Abs(wrongDen1) > 1
                             If wrongNum1 Mod wrongDen1 <> 0 Then
                                 wrongX = reduce(wrongNum1, wrongDen1)
@@ -147,9 +149,9 @@ Module pmGetAnswer
                             End If
                             testWrongX = Math.Round(wrongNum1 / wrongDen1, 7)
 
-                            wrongNum2 = randum.Next(Convert.ToInt32(-.maxXanswer.Value), Convert.ToInt32(.maxXanswer.Value + 1))
+                            wrongNum2 = randum.Next(Convert.ToInt32(-.maxYanswer.Value), Convert.ToInt32(.maxYanswer.Value + 1))
                             Do
-                                wrongDen2 = randum.Next(Convert.ToInt32(-.maxYanswer.Value), Convert.ToInt32(.maxYanswer.Value + 1))
+                                wrongDen2 = randum.Next(Convert.ToInt32(-.maxXanswer.Value), Convert.ToInt32(.maxXanswer.Value + 1))
                             Loop Until Math.Abs(wrongDen2) > 1
                             If wrongNum2 Mod wrongDen2 <> 0 Then
                                 wrongY = reduce(wrongNum2, wrongDen2)

@@ -33,6 +33,14 @@ Public Class JobTests
             .fractionCount.Value = 2
             Assert.Equal(3D, .quesType1.Value)
             Assert.Equal("6", .total.Text)
+            ' Lowering the count takes it from the kind that can give it up.
+            .quesType1.Value = 2
+            Assert.Equal({1D, 1D}, {.wholeNumbersCount.Value, .fractionCount.Value})
+            .quesType1.Value = 1
+            Assert.Equal({2D, 1D, 1D}, {.quesType1.Value, .wholeNumbersCount.Value, .fractionCount.Value})
+            .wholeNumbersCount.Value = 25
+            .quesType1.Value = 25
+            Assert.Equal({24D, 1D}, {.wholeNumbersCount.Value, .fractionCount.Value})
             ' The last equation form can't be unchecked.
             .eqType1.Checked = False
             Assert.True(.eqType1.Checked)
@@ -65,6 +73,19 @@ Public Class JobTests
                 End If
             Next
         End With
+        ' Every fraction option, right or wrong, keeps its numerator within the y answer limit and
+        ' its denominator within the x one, as the "?" tips say.
+        Dim window = openWindow()
+        window.maxXanswer.Value = 20
+        window.maxYanswer.Value = 3
+        window.uniqueSolution.Checked = True
+        window.fractions.Checked = True
+        window.wholeNumbers.Checked = False
+        generate(window, 10, 0, 0)
+        For Each fraction In Text.RegularExpressions.Regex.Matches(String.Join(" ", pmMultiFormMod.wsAnswerPos(0).SelectMany(Function(options) options)), "(-?\d+)/(\d+)").Cast(Of Text.RegularExpressions.Match)()
+            Assert.InRange(Math.Abs(CInt(fraction.Groups(1).Value)), 1, 3)
+            Assert.InRange(CInt(fraction.Groups(2).Value), 2, 20)
+        Next
     End Sub
 
     <Fact>
