@@ -18,18 +18,16 @@ Module pmCreateForm
         Dim no_title As Boolean = IIf(fHeader.title.Text = "", True, False)
         Dim no_instructions As Boolean = IIf(fHeader.instructions.Text = "", True, False)
         Dim totalPage As Integer 'allows room for print paper
-        Dim labels As Integer
         Dim answerSize As Integer 'calculates how much space a single answer needs (based on multiple choice)
         Dim iterator As Integer = 0 'creates a problem number
         Dim difference As Integer 'used for starting problem number when on different pages
         Dim textBlockSize As Integer 'number of characters needed to fill the preview box width
         Dim block As Integer 'number of answer key characters used
-        Dim sizeVertNumSep As Integer
+        Dim leftNum As Integer 'problem index shown in the left column
         Dim rightNum As Integer 'problem index shown in the right column
         Dim sizeVertNum As Integer
         Dim sets As Integer 'calculates the number of sets/forms (default is 1)
         Dim setTotal As Integer 'calculates the total number of problems for each set (default is total number of problems)
-        Dim templates As Integer
         Dim i As Integer
         Dim j As Integer
         Dim rLines As Integer
@@ -40,8 +38,6 @@ Module pmCreateForm
             ' Text lines per problem. Multiple choice uses 7: two equation lines, one blank line
             ' and four options. Open-ended uses just the two equation lines.
             answerSize = IIf(.multChoice.Checked = True, 7, 2)
-            labels = .problemsPerPage.Value
-            templates = IIf(.multChoice.Checked = True, 12, 30)
 
             'write date/period
             If fHeader.DandP.Checked = True Then
@@ -122,8 +118,8 @@ Module pmCreateForm
                     difference = setTotal / 2
                     textBlockSize = 12 * IIf(.saveOneOnly.Enabled = True, 6, 4)
                 Else
-                    If questionsRemaining / labels >= 1 Then
-                        difference = labels / 2
+                    If questionsRemaining / .problemsPerPage.Value >= 1 Then
+                        difference = .problemsPerPage.Value / 2
                         textBlockSize = 0
                     Else
                         difference = IIf(questionsRemaining Mod 2 = 0, questionsRemaining / 2, (questionsRemaining + 1) / 2)
@@ -165,7 +161,7 @@ Module pmCreateForm
                     ' Vertical numbering runs down the left column and then the right one (i and i
                     ' + difference). Otherwise the numbers alternate across (2j and 2j + 1). j is
                     ' never reset, so it keeps counting across pages.
-                    sizeVertNumSep = IIf(.verticalNumbering.Checked = True, i, 2 * j)
+                    leftNum = IIf(.verticalNumbering.Checked = True, i, 2 * j)
                     rightNum = IIf(.verticalNumbering.Checked = True, i + difference, (2 * j) + 1)
 
                     ' lLines is 39 only when the left number (i + 1) is below 10 and the right
@@ -184,24 +180,24 @@ Module pmCreateForm
                     ' left-column problem.
                     If i = iterator + difference - 1 And Not questionsRemaining Mod 2 = 0 And sets_write = sets Then
                         ' Numbers below 10 get a leading space so the periods line up.
-                        .questionPreview.AppendText(IIf(sizeVertNumSep + 1 < 10, " ", "") & sizeVertNumSep + 1 & "." & Space(2) & wsEq1(formNumber)(sizeVertNumSep) & vbLf)
-                        .questionPreview.AppendText(Space(5) & wsEq2(formNumber)(sizeVertNumSep) & IIf(fPreview.multChoice.Checked = True, vbLf & vbLf, vbLf))
+                        .questionPreview.AppendText(IIf(leftNum + 1 < 10, " ", "") & leftNum + 1 & "." & Space(2) & wsEq1(formNumber)(leftNum) & vbLf)
+                        .questionPreview.AppendText(Space(5) & wsEq2(formNumber)(leftNum) & IIf(fPreview.multChoice.Checked = True, vbLf & vbLf, vbLf))
                         If .multChoice.Checked = True Then
-                            .questionPreview.AppendText(Space(5) & "[A] " & wsAnswerPos(formNumber)(sizeVertNumSep)(0) & vbLf)
-                            .questionPreview.AppendText(Space(5) & "[B] " & wsAnswerPos(formNumber)(sizeVertNumSep)(1) & vbLf)
-                            .questionPreview.AppendText(Space(5) & "[C] " & wsAnswerPos(formNumber)(sizeVertNumSep)(2) & vbLf)
-                            .questionPreview.AppendText(Space(5) & "[D] " & wsAnswerPos(formNumber)(sizeVertNumSep)(3) & vbLf)
+                            .questionPreview.AppendText(Space(5) & "[A] " & wsAnswerPos(formNumber)(leftNum)(0) & vbLf)
+                            .questionPreview.AppendText(Space(5) & "[B] " & wsAnswerPos(formNumber)(leftNum)(1) & vbLf)
+                            .questionPreview.AppendText(Space(5) & "[C] " & wsAnswerPos(formNumber)(leftNum)(2) & vbLf)
+                            .questionPreview.AppendText(Space(5) & "[D] " & wsAnswerPos(formNumber)(leftNum)(3) & vbLf)
                         End If
                     Else
                         ' Pads the left equation to 37 characters. Space rejects a negative count,
                         ' so equations longer than that cannot be placed.
-                        .questionPreview.AppendText(IIf(sizeVertNumSep + 1 < 10, " ", "") & sizeVertNumSep + 1 & "." & Space(2) & wsEq1(formNumber)(sizeVertNumSep) & Space(37 - Len(wsEq1(formNumber)(sizeVertNumSep))) & IIf(rightNum + 1 < 10, " ", "") & rightNum + 1 & "." & Space(2) & wsEq1(formNumber)(rightNum) & vbLf)
-                        .questionPreview.AppendText(Space(5) & wsEq2(formNumber)(sizeVertNumSep) & Space(rLines - Len(wsEq2(formNumber)(sizeVertNumSep))) & wsEq2(formNumber)(rightNum) & IIf(fPreview.multChoice.Checked = True, vbLf & vbLf, vbLf))
+                        .questionPreview.AppendText(IIf(leftNum + 1 < 10, " ", "") & leftNum + 1 & "." & Space(2) & wsEq1(formNumber)(leftNum) & Space(37 - Len(wsEq1(formNumber)(leftNum))) & IIf(rightNum + 1 < 10, " ", "") & rightNum + 1 & "." & Space(2) & wsEq1(formNumber)(rightNum) & vbLf)
+                        .questionPreview.AppendText(Space(5) & wsEq2(formNumber)(leftNum) & Space(rLines - Len(wsEq2(formNumber)(leftNum))) & wsEq2(formNumber)(rightNum) & IIf(fPreview.multChoice.Checked = True, vbLf & vbLf, vbLf))
                         If .multChoice.Checked = True Then
-                            .questionPreview.AppendText(Space(5) & "[A] " & wsAnswerPos(formNumber)(sizeVertNumSep)(0) & Space(lLines - Len(wsAnswerPos(formNumber)(sizeVertNumSep)(0))) & "[A] " & wsAnswerPos(formNumber)(rightNum)(0) & vbLf)
-                            .questionPreview.AppendText(Space(5) & "[B] " & wsAnswerPos(formNumber)(sizeVertNumSep)(1) & Space(lLines - Len(wsAnswerPos(formNumber)(sizeVertNumSep)(1))) & "[B] " & wsAnswerPos(formNumber)(rightNum)(1) & vbLf)
-                            .questionPreview.AppendText(Space(5) & "[C] " & wsAnswerPos(formNumber)(sizeVertNumSep)(2) & Space(lLines - Len(wsAnswerPos(formNumber)(sizeVertNumSep)(2))) & "[C] " & wsAnswerPos(formNumber)(rightNum)(2) & vbLf)
-                            .questionPreview.AppendText(Space(5) & "[D] " & wsAnswerPos(formNumber)(sizeVertNumSep)(3) & Space(lLines - Len(wsAnswerPos(formNumber)(sizeVertNumSep)(3))) & "[D] " & wsAnswerPos(formNumber)(rightNum)(3) & vbLf)
+                            .questionPreview.AppendText(Space(5) & "[A] " & wsAnswerPos(formNumber)(leftNum)(0) & Space(lLines - Len(wsAnswerPos(formNumber)(leftNum)(0))) & "[A] " & wsAnswerPos(formNumber)(rightNum)(0) & vbLf)
+                            .questionPreview.AppendText(Space(5) & "[B] " & wsAnswerPos(formNumber)(leftNum)(1) & Space(lLines - Len(wsAnswerPos(formNumber)(leftNum)(1))) & "[B] " & wsAnswerPos(formNumber)(rightNum)(1) & vbLf)
+                            .questionPreview.AppendText(Space(5) & "[C] " & wsAnswerPos(formNumber)(leftNum)(2) & Space(lLines - Len(wsAnswerPos(formNumber)(leftNum)(2))) & "[C] " & wsAnswerPos(formNumber)(rightNum)(2) & vbLf)
+                            .questionPreview.AppendText(Space(5) & "[D] " & wsAnswerPos(formNumber)(leftNum)(3) & Space(lLines - Len(wsAnswerPos(formNumber)(leftNum)(3))) & "[D] " & wsAnswerPos(formNumber)(rightNum)(3) & vbLf)
                         End If
                     End If
                     ' Gaps go between rows only. The inserted blank line is selected and its font
