@@ -71,9 +71,9 @@ Module pmCreateSystem
                     displayLine2 = displayLine1 & Math.Abs(coef2) & String.Format("{0}", var2)
                 End If
                 If constant < 0 Then
-                    displayLine = CStr(displayLine2 & IIf(constant = 0, "", " - " & (Math.Abs(constant))))
+                    displayLine = displayLine2 & IIf(constant = 0, "", " - " & (Math.Abs(constant)))
                 Else
-                    displayLine = CStr(displayLine2 & IIf(constant = 0, "", " + " & constant))
+                    displayLine = displayLine2 & IIf(constant = 0, "", " + " & constant)
                 End If
 
 
@@ -97,9 +97,9 @@ Module pmCreateSystem
                     displayLine2 = displayLine1 & Math.Abs(coef1) & String.Format("{0}", var1)
                 End If
                 If constant < 0 Then
-                    displayLine = CStr(displayLine2 & IIf(constant = 0, "", " - " & (Math.Abs(constant))))
+                    displayLine = displayLine2 & IIf(constant = 0, "", " - " & (Math.Abs(constant)))
                 Else
-                    displayLine = CStr(displayLine2 & IIf(constant = 0, "", " + " & constant))
+                    displayLine = displayLine2 & IIf(constant = 0, "", " + " & constant)
                 End If
 
         End Select
