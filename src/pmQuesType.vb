@@ -99,10 +99,10 @@ Module pmQuesType
 
 
                 If fPreview.randomVar.Checked = True Then
-                    ' Next(2, 25) returns 2 to 24, so vP - 1 is never below 1.
-                    Dim vP As Integer = randum.Next(2, 25)
-                    var1(counter) = pmGetLetterMod.getVariable(vP)
-                    var2(counter) = pmGetLetterMod.getVariable(vP - 1)
+                    ' Next(2, 25) returns 2 to 24, so varNum - 1 is never below 1.
+                    Dim varNum As Integer = randum.Next(2, 25)
+                    var1(counter) = pmGetLetterMod.getVariable(varNum)
+                    var2(counter) = pmGetLetterMod.getVariable(varNum - 1)
                 Else
                     var1(counter) = fPreview.firstVar.Text
                     var2(counter) = fPreview.secondVar.Text
@@ -127,11 +127,11 @@ Module pmQuesType
 
                         ' eqType must hold at least one format, because indexing an empty
                         ' ArrayList throws.
-                        Dim rand As Integer = eqType(Int(Rnd() * eqType.Count))
-                        eq1(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX1, pmCreateCoeffs.coeffY1, pmCreateCoeffs.const1, rand, var1(counter), var2(counter))
+                        Dim eq1Type As Integer = eqType(Int(Rnd() * eqType.Count))
+                        eq1(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX1, pmCreateCoeffs.coeffY1, pmCreateCoeffs.const1, eq1Type, var1(counter), var2(counter))
 
-                        Dim rand1 As Integer = eqType(Int(Rnd() * eqType.Count))
-                        eq2(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX2, pmCreateCoeffs.coeffY2, pmCreateCoeffs.const2, rand1, var1(counter), var2(counter))
+                        Dim eq2Type As Integer = eqType(Int(Rnd() * eqType.Count))
+                        eq2(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX2, pmCreateCoeffs.coeffY2, pmCreateCoeffs.const2, eq2Type, var1(counter), var2(counter))
 
 
                         While wrongAnswer.Count < 4
@@ -145,11 +145,11 @@ Module pmQuesType
 
                     Case 2 'no solution
 
-                        Dim rand As Integer = eqType(Int(Rnd() * eqType.Count))
+                        Dim eq1Type As Integer = eqType(Int(Rnd() * eqType.Count))
                         answer(counter) = pmGetAnswer.getAnswer("none", 2, otherTypes, counter, True)
-                        eq1(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX1, pmCreateCoeffs.coeffY1, pmCreateCoeffs.const1, rand, var1(counter), var2(counter))
-                        Dim rand1 As Integer = eqType(Int(Rnd() * eqType.Count))
-                        eq2(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX2, pmCreateCoeffs.coeffY2, pmCreateCoeffs.const2, rand1, var1(counter), var2(counter))
+                        eq1(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX1, pmCreateCoeffs.coeffY1, pmCreateCoeffs.const1, eq1Type, var1(counter), var2(counter))
+                        Dim eq2Type As Integer = eqType(Int(Rnd() * eqType.Count))
+                        eq2(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX2, pmCreateCoeffs.coeffY2, pmCreateCoeffs.const2, eq2Type, var1(counter), var2(counter))
 
                         While wrongAnswer.Count < 4
                             tempAnswer = IIf(wrongAnswer.Count = p(counter), answer(counter), pmGetAnswer.getAnswer("none", wrongAnswer.Count, otherTypes, counter, False))
@@ -158,11 +158,11 @@ Module pmQuesType
 
                     Case 3 'infinity
 
-                        Dim rand As Integer = eqType(Int(Rnd() * eqType.Count))
+                        Dim eq1Type As Integer = eqType(Int(Rnd() * eqType.Count))
                         answer(counter) = pmGetAnswer.getAnswer("infinity", 3, otherTypes, counter, True)
-                        eq1(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX1, pmCreateCoeffs.coeffY1, pmCreateCoeffs.const1, rand, var1(counter), var2(counter))
-                        Dim rand1 As Integer = eqType(Int(Rnd() * eqType.Count))
-                        eq2(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX2, pmCreateCoeffs.coeffY2, pmCreateCoeffs.const2, rand1, var1(counter), var2(counter))
+                        eq1(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX1, pmCreateCoeffs.coeffY1, pmCreateCoeffs.const1, eq1Type, var1(counter), var2(counter))
+                        Dim eq2Type As Integer = eqType(Int(Rnd() * eqType.Count))
+                        eq2(counter) = pmCreateSystem.createSystem(pmCreateCoeffs.coeffX2, pmCreateCoeffs.coeffY2, pmCreateCoeffs.const2, eq2Type, var1(counter), var2(counter))
 
                         While wrongAnswer.Count < 4
                             tempAnswer = IIf(wrongAnswer.Count = p(counter), answer(counter), pmGetAnswer.getAnswer("infinity", wrongAnswer.Count, otherTypes, counter, False))
@@ -174,7 +174,7 @@ Module pmQuesType
 
                 For x = 0 To 3
                     ReDim Preserve answerPos(counter)(x)
-                    answerPos(counter)(x) = IIf(Not (x = p(counter)), wrongAnswer(x), wrongAnswer(x))
+                    answerPos(counter)(x) = wrongAnswer(x)
                 Next
 
                 eq1List.Add(eq1(counter))
