@@ -41,10 +41,8 @@ Public Class fPreview
                 ' Only panels placed directly on the form are scanned, and only checkboxes one
                 ' level inside them get the look handlers. GroupBox1 is a Panel, so the eqType
                 ' boxes are included.
-                Dim pnl As Control = DirectCast(c, Panel)
-
                 'Checks to see if the control class is a checkbox.
-                For Each chk As Control In pnl.Controls
+                For Each chk As Control In c.Controls
                     If TypeOf chk Is CheckBox Then
 
                         ' Several checkboxes also have Handles-based CheckedChanged subs; both
@@ -579,8 +577,8 @@ Public Class fPreview
         Next
         'sets warning of saving multiple multiple pages
         If Val(total.Text) > 20 And Val(numForms.Text) > 1 Then
-            warnings.Text = "Please note that saving multiple forms with a" & Chr(10)
-            warnings.Text += "higher number of total questions will take longer to save." & Chr(10)
+            warnings.Text = "Please note that saving multiple forms with a" & vbLf
+            warnings.Text += "higher number of total questions will take longer to save." & vbLf
             warnings.Text += "Please be patient when doing so."
         Else
             warnings.Text = "No messages"
@@ -588,8 +586,8 @@ Public Class fPreview
     End Sub
 
     Private Sub firstVar_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles firstVar.TextChanged
-        xAnswerLabel.Text = String.Format("Choose a maximum" + Chr(13) + Chr(10) + "absolute value answer" & Chr(13) + Chr(10) & "for {0}.", firstVar.Text)
-        xCoeffLabel.Text = String.Format("Choose a maximum" + Chr(13) + Chr(10) + "coefficient for {0}.", firstVar.Text)
+        xAnswerLabel.Text = String.Format("Choose a maximum" + vbCrLf + "absolute value answer" & vbCrLf & "for {0}.", firstVar.Text)
+        xCoeffLabel.Text = String.Format("Choose a maximum" + vbCrLf + "coefficient for {0}.", firstVar.Text)
         'Toolstip messages for the maximum coefficient values based on the variable
         ToolTip1.SetToolTip(maxXcoeff, String.Format("The coefficients for {0} will be between", firstVar.Text) + vbCrLf + String.Format("{0} and -{0} inclusive.", maxXcoeff.Value))
 
@@ -610,10 +608,10 @@ Public Class fPreview
     End Sub
 
     Private Sub secondVar_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles secondVar.TextChanged
-        yAnswerLabel.Text = String.Format("Choose a maximum" + Chr(10) + "absolute value answer" & Chr(10) & "for {0}.", secondVar.Text)
-        yCoeffLabel.Text = String.Format("Choose a maximum" + Chr(10) + "coefficient for {0}.", secondVar.Text)
+        yAnswerLabel.Text = String.Format("Choose a maximum" + vbLf + "absolute value answer" & vbLf & "for {0}.", secondVar.Text)
+        yCoeffLabel.Text = String.Format("Choose a maximum" + vbLf + "coefficient for {0}.", secondVar.Text)
         'Toolstip messages for the maximum coefficient values based on the variable
-        ToolTip1.SetToolTip(maxYcoeff, String.Format("The coefficients for {0} will be between", secondVar.Text) + Chr(10) + String.Format("{0} and -{0} inclusive.", maxYcoeff.Value))
+        ToolTip1.SetToolTip(maxYcoeff, String.Format("The coefficients for {0} will be between", secondVar.Text) + vbLf + String.Format("{0} and -{0} inclusive.", maxYcoeff.Value))
 
         For Each jChk As CheckBox In Me.GroupBox1.Controls
             Select Case jChk.Name
@@ -631,14 +629,14 @@ Public Class fPreview
 
     Private Sub toggleQuestions_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toggleQuestions.CheckedChanged
         If toggleQuestions.Checked = False And toggleAnswers.Checked = False And Val(numForms.Text) > 1 Then
-            warnings.Text = "You need to toggle the questions and/or answers or else the" & Chr(10) & "forms will be the same."
+            warnings.Text = "You need to toggle the questions and/or answers or else the" & vbLf & "forms will be the same."
         Else
             warnings.Text = "No messages."
         End If
     End Sub
     Private Sub toggleAnswers_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toggleAnswers.CheckedChanged
         If toggleQuestions.Checked = False And toggleAnswers.Checked = False And Val(numForms.Text) > 1 Then
-            warnings.Text = "You need to toggle the questions and/or answers or else the" & Chr(10) & "forms will be the same."
+            warnings.Text = "You need to toggle the questions and/or answers or else the" & vbLf & "forms will be the same."
         Else
             warnings.Text = "No messages."
         End If
@@ -721,7 +719,7 @@ Public Class fPreview
     ''' A new form count no longer matches any generated forms, so all output buttons wait for the
     ''' next Generate.
     ''' </summary>
-    Private Sub numForms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numForms.SelectedIndexChanged
+    Private Sub numForms_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numForms.SelectedIndexChanged
         printFile.Enabled = False
         saveOneOnly.Enabled = False
         saveAllButton.Enabled = False
@@ -744,8 +742,8 @@ Public Class fPreview
         If Val(numForms.Text) > 1 Then
             'sets warning of saving multiple multiple pages
             If Val(total.Text) > 20 Then
-                warnings.Text = "Please note that saving multiple forms with a" & Chr(10)
-                warnings.Text += "higher number of total questions will take longer to save." & Chr(10)
+                warnings.Text = "Please note that saving multiple forms with a" & vbLf
+                warnings.Text += "higher number of total questions will take longer to save." & vbLf
                 warnings.Text += "Please be patient when doing so."
             Else
                 warnings.Text = "No messages"
@@ -783,7 +781,7 @@ Public Class fPreview
     Private Sub firstVarNum_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles firstVarNum.Scroll
         ' The two letters must differ. When the texts match, the other index moves one step and
         ' both texts are refreshed. Scroll comes before Value changes, so NewValue is read.
-        If e.NewValue <= 24 And e.NewValue >= 2 Then
+        If e.NewValue <= firstVarNum.Maximum And e.NewValue >= firstVarNum.Minimum Then
             firstVar.Text = getVariable(e.NewValue)
             If firstVar.Text = secondVar.Text Then
                 secondVarNum.Value -= 1
@@ -794,7 +792,7 @@ Public Class fPreview
 
     Private Sub secondVarNum_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles secondVarNum.Scroll
         ' Mirror of firstVarNum_Scroll: a match moves the first index up by one.
-        If e.NewValue <= 23 And e.NewValue >= 1 Then
+        If e.NewValue <= secondVarNum.Maximum And e.NewValue >= secondVarNum.Minimum Then
             secondVar.Text = getVariable(e.NewValue)
             If secondVar.Text = firstVar.Text Then
                 firstVarNum.Value += 1
